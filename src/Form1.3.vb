@@ -190,7 +190,7 @@ Partial Friend Class Form1
 		' folder is the default.
 		Filename = CheckBox.Tag
 		Select Case Filename
-			Case "ZFDNAL", "ZENAPPMSI"
+			Case "ZFDNAL", "ZAPPMSI"
 				LogPath = NALDebugPath
 			Case "ZISWIN"
 				LogPath = ZiswinDebugPath
@@ -223,7 +223,7 @@ Partial Friend Class Form1
 		End If
 	End Sub
 	
-	Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim RegPtr As RegistryKey
 		Dim ProductVersion As String
 		
@@ -269,6 +269,8 @@ Partial Friend Class Form1
 		If ProductVersion <> "" Then CustomTool4Path = ProductVersion
 		ProductVersion = RegPtr.GetValue("CustomTool4Name")
 		If ProductVersion <> "" Then CustomTool4Name = ProductVersion
+		ProductVersion = RegPtr.GetValue("NalMasterCache")
+		If ProductVersion <> "" Then NalMasterCache = ProductVersion
 		
 		DefaultNALDebugPath = ZenInstallPath
 		NALDebugPath = DefaultNALDebugPath
@@ -281,43 +283,43 @@ Partial Friend Class Form1
 		' Runs after the paths are set, so the NAL detail boxes reflect the stored Level.
 		CheckNalDebugLevel()
 	End Sub
-	Private Sub CheckBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.Click
 		SetDebugState(sender, AgentDebugKey, "WMiPrint")
 	End Sub
 	
-	Private Sub CheckBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.Click
 		SetDebugState(sender, AgentDebugKey, "NWGINA")
 	End Sub
 	
-	Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.Click
 		SetDebugState(sender, AgentDebugKey, "RMPol")
 	End Sub
 	
-	Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.Click
 		SetDebugState(sender, AgentDebugKey, "InvPol")
 	End Sub
 	
-	Private Sub CheckBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.Click
 		SetDebugState(sender, AgentDebugKey, "WMGrpPol")
 	End Sub
 	
-	Private Sub CheckBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.Click
 		SetDebugState(sender, AgentDebugKey, "WMGrpPolUser")
 	End Sub
 	
-	Private Sub CheckBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.Click
 		SetDebugState(sender, AgentDebugKey, "WMGrpPolWks")
 	End Sub
 	
-	Private Sub CheckBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.Click
 		SetDebugState(sender, AgentDebugKey, "WMPM")
 	End Sub
 	
-	Private Sub CheckBox12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.Click
 		SetDebugState(sender, AgentDebugKey, "WMPolHlp")
 	End Sub
 	
-	Private Sub CheckBox11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.Click
 		SetDebugState(sender, AgentDebugKey, "WMPrtNT")
 	End Sub
 	
@@ -329,11 +331,11 @@ Partial Friend Class Form1
 		SetDebugState(sender, AgentDebugKey, "WmZenCfg")
 	End Sub
 	
-	Private Sub CheckBox23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox23.Click
 		SetDebugState(sender, AgentDebugKey, "ZenPol")
 	End Sub
 	
-	Private Sub CheckBox18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.Click
 		SetDebugState(sender, AgentDebugKey, "ZenPolStatus")
 	End Sub
 	
@@ -349,7 +351,7 @@ Partial Friend Class Form1
 		GetDebugState(sender, AgentDebugKey, "WmZenCfg")
 	End Sub
 	
-	Private Sub CheckBox2_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox2_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "RMPol")
 	End Sub
 	
@@ -361,43 +363,43 @@ Partial Friend Class Form1
 		SetDebugState(sender, AgentDebugKey, "WM")
 	End Sub
 	
-	Private Sub CheckBox1_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox1_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "InvPol")
 	End Sub
 	
-	Private Sub CheckBox5_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox5_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMGrpPol")
 	End Sub
 	
-	Private Sub CheckBox8_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox8_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox8.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMGrpPolUser")
 	End Sub
 	
-	Private Sub CheckBox7_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox7_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox7.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMGrpPolWks")
 	End Sub
 	
-	Private Sub CheckBox9_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox9_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMPM")
 	End Sub
 	
-	Private Sub CheckBox12_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox12_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox12.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMPolHlp")
 	End Sub
 	
-	Private Sub CheckBox11_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox11_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox11.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMPrtNT")
 	End Sub
 	
-	Private Sub CheckBox10_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox10_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "WMiPrint")
 	End Sub
 	
-	Private Sub CheckBox23_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox23_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox23.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "ZenPol")
 	End Sub
 	
-	Private Sub CheckBox18_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox18_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox18.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "ZenPolStatus")
 	End Sub
 	
@@ -413,16 +415,16 @@ Partial Friend Class Form1
 		GetDebugState(sender, AgentDebugKey, "WMRUNDLL")
 	End Sub
 	
-	Private Sub CheckBox4_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox4_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.VisibleChanged
 		GetDebugState(sender, AgentDebugKey, "NWGINA")
 	End Sub
 	
-	Private Sub CheckBox29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox29.Click
 		' -1 takes the level from the box. 2 is the ceiling and 1 selects string storage.
 		SetDebugState(sender, ZENworksKey, "ZISWin Log", - 1, 2, 1)
 	End Sub
 	
-	Private Sub CheckBox29_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub CheckBox29_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox29.VisibleChanged
 		GetDebugState(sender, ZENworksKey, "ZISWin Log")
 	End Sub
 	

@@ -30,6 +30,17 @@ Partial Friend Class Form1
     Public Shared ZenInstallPath As String
     Public Shared ZENCleanup As String
     Public Shared NalMasterCache As String
+    ' Append (3) is the log handling checked at start.
+    Public DefaultDebugLevel As Integer = 3
+    Public Const DefaultViewer As String = "Notepad.exe"
+    Public Shared LogViewer As String = DefaultViewer
+    Public NALDebugPath As String
+    Public DefaultNALDebugPath As String
+    Public AgentDebugPath As String
+    Public ZiswinDebugPath As String
+    Public InstDebugPath As String
+    Public TempPath As String
+    Public ProgramsPath As String
 #End Region
 
 #Region " Debug "
@@ -49,11 +60,11 @@ Partial Friend Class Form1
         GetDebugState(sender, NALDebugKey, "Library", 0, "HKLM")
     End Sub
 
-    Private Sub CheckBox15_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox15.Click
         SetDebugState(sender, NALDebugKey, "MUP", -1, 1, 2, "HKLM")
     End Sub
 
-    Private Sub CheckBox15_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox15_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox15.VisibleChanged
         GetDebugState(sender, NALDebugKey, "MUP", 0, "HKLM")
     End Sub
 
@@ -65,11 +76,11 @@ Partial Friend Class Form1
         GetDebugState(sender, NALDebugKey, "MSI", 0, "HKLM")
     End Sub
 
-    Private Sub CheckBox14_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox14.Click
         SetDebugState(sender, NALDebugKey, "Reporting", -1, 1, 2, "HKLM")
     End Sub
 
-    Private Sub CheckBox14_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox14_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox14.VisibleChanged
         GetDebugState(sender, NALDebugKey, "Reporting", 0, "HKLM")
     End Sub
 
@@ -81,19 +92,19 @@ Partial Friend Class Form1
         GetDebugState(sender, NALDebugKey, "Service", 0, "HKLM")
     End Sub
 
-    Private Sub CheckBox16_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox16.Click
         SetDebugState(sender, NALDebugKey, "Start", -1, 1, 2, "HKLM")
     End Sub
 
-    Private Sub CheckBox16_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox16_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox16.VisibleChanged
         GetDebugState(sender, NALDebugKey, "Start", 0, "HKLM")
     End Sub
 
-    Private Sub CheckBox13_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox13.Click
         SetDebugState(sender, NALDebugKey, "Workstation", -1, 1, 2, "HKLM")
     End Sub
 
-    Private Sub CheckBox13_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox13_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox13.VisibleChanged
         GetDebugState(sender, NALDebugKey, "Workstation", 0, "HKLM")
     End Sub
 
@@ -118,10 +129,10 @@ Partial Friend Class Form1
     End Sub
 
     'SetAgent Debug
-    Private Sub CheckBox28_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox28_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox28.Click
         sender.checked = True
     End Sub
-    Private Sub CheckBox36_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckBox36_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox36.Click
         sender.checked = True
     End Sub
     Private Sub CheckBox37_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox37.Click

@@ -73,6 +73,52 @@ Partial Friend Class Form1
     Public WithEvents CheckBox29 As System.Windows.Forms.CheckBox
     Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
+    Private components As System.ComponentModel.IContainer
+    Private Shared m_vb6FormDefInstance As Form1
+    Private Shared m_InitializingDefInstance As Boolean
+
+    Public Sub New()
+        MyBase.New()
+        ' The form that the program starts is the default instance, and so is the one that
+        ' DefInstance makes once it is closed.
+        If m_vb6FormDefInstance Is Nothing OrElse m_vb6FormDefInstance.IsDisposed Then m_vb6FormDefInstance = Me
+        InitializeComponent()
+    End Sub
+
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Public WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox5 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox7 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox8 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox9 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox10 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox11 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox12 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox13 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox15 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox16 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox18 As System.Windows.Forms.CheckBox
+    Public WithEvents CheckBox23 As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem12 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem15 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem16 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem17 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem18 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem19 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem20 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem21 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem22 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem23 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem24 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem25 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem26 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem27 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem28 As System.Windows.Forms.MenuItem
 #End Region
 
 End Class
