@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ' Each test starts Form1 as the program does, against the run's own registry store, and
-' clicks as a user does: the box toggles, then its Click event runs the Handles wiring.
+' clicks as a user does, so that the Handles wiring is what runs.
 Public Class Form1Tests
     Implements IDisposable
 
@@ -22,8 +22,15 @@ Public Class Form1Tests
 
     ' Clears what the program keeps, seeds InstallPath and whatever Seed stores, and shows Form1.
     Private Function Start(Optional ByVal Seed As Action = Nothing) As Form1
-        Registry.LocalMachine.DeleteSubKeyTree("Software", False)
-        Registry.CurrentUser.DeleteSubKeyTree("Software", False)
+        ' Mono keeps a deleted key's values in memory, so the values are deleted one by one.
+        For Each Key As RegistryKey In {Registry.LocalMachine.CreateSubKey(Form1.AgentDebugKey), Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey),
+                                        Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey), Registry.LocalMachine.CreateSubKey(Options.SettingsKey),
+                                        Registry.CurrentUser.CreateSubKey(Form1.ZENworksKey)}
+            For Each Name As String In Key.GetValueNames()
+                Key.DeleteValue(Name)
+            Next
+            Key.Close()
+        Next
         Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey).SetValue("InstallPath", Agent)
         If Seed IsNot Nothing Then Seed()
         Form = New Form1()
@@ -31,12 +38,8 @@ Public Class Form1Tests
         Return Form
     End Function
 
+    ' OnClick toggles a box or selects a radio button, as a mouse click does, then raises Click.
     Private Shared Sub ClickOn(ByVal Target As Control)
-        If TypeOf Target Is CheckBox Then
-            DirectCast(Target, CheckBox).Checked = Not DirectCast(Target, CheckBox).Checked
-        ElseIf TypeOf Target Is RadioButton Then
-            DirectCast(Target, RadioButton).Checked = True
-        End If
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
     End Sub
 
@@ -61,5 +64,163 @@ Public Class Form1Tests
         Assert.Equal(Agent & "DebugLogs\", f.AgentDebugPath)
         Assert.Equal(Agent, f.NALDebugPath)
         Assert.Same(f, Form1.DefInstance)
+    End Sub
+    <Fact>
+    Public Sub WorkstationManagerBoxesWriteTheirValuesAndShowStoredOnes()
+        Dim f As Form1 = Start(Sub() Registry.LocalMachine.CreateSubKey(Form1.AgentDebugKey).SetValue("WMPM", 2))
+        f.TabControl1.SelectedTab = f.TabPage2
+        Assert.True(f.CheckBox9.Checked)
+        Dim Boxes As New Dictionary(Of CheckBox, String) From {
+            {f.CheckBox1, "InvPol"}, {f.CheckBox2, "RMPol"}, {f.CheckBox3, "WM"}, {f.CheckBox5, "WMGrpPol"},
+            {f.CheckBox6, "EnableDebug"}, {f.CheckBox7, "WMGrpPolWks"}, {f.CheckBox8, "WMGrpPolUser"},
+            {f.CheckBox10, "WMiPrint"}, {f.CheckBox11, "WMPrtNT"}, {f.CheckBox12, "WMPolHlp"},
+            {f.CheckBox18, "ZenPolStatus"}, {f.CheckBox21, "WmZenCfg"}, {f.CheckBox22, "WMRUNDLL"},
+            {f.CheckBox23, "ZenPol"}, {f.CheckBox39, "ZENWSREG"}}
+        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
+            ClickOn(Box.Key)
+            Assert.Equal(3, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
+            ClickOn(Box.Key)
+            Assert.Equal(0, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LogHandlingRewritesTheCheckedAgentValues()
+        Dim f As Form1 = Start()
+        f.TabControl1.SelectedTab = f.TabPage2
+        ClickOn(f.CheckBox3)
+        ClickOn(f.CheckBox29)
+        ClickOn(f.RadioButton6)
+        Assert.Equal(1, Value(Registry.LocalMachine, Form1.AgentDebugKey, "WM"))
+        Assert.Equal("1", Value(Registry.LocalMachine, Form1.ZENworksKey, "ZISWin Log"))
+        Assert.Null(Value(Registry.LocalMachine, Form1.AgentDebugKey, "InvPol"))
+        ' A box checked afterwards takes the level that was chosen.
+        ClickOn(f.CheckBox1)
+        Assert.Equal(1, Value(Registry.LocalMachine, Form1.AgentDebugKey, "InvPol"))
+        ClickOn(f.RadioButton4)
+        Assert.Equal(2, Value(Registry.LocalMachine, Form1.AgentDebugKey, "WM"))
+        ClickOn(f.RadioButton5)
+        Assert.Equal(3, Value(Registry.LocalMachine, Form1.AgentDebugKey, "InvPol"))
+        Assert.Equal("2", Value(Registry.LocalMachine, Form1.ZENworksKey, "ZISWin Log"))
+    End Sub
+
+    <Fact>
+    Public Sub ApplicationLauncherLevelFollowsEnableAndTheMessageLevels()
+        Dim f As Form1 = Start()
+        ClickOn(f.CheckBox24)
+        Assert.Equal(15, Value(Registry.LocalMachine, Form1.NALDebugKey, "Level"))
+        ClickOn(f.CheckBox31)
+        Assert.Equal(5, Value(Registry.LocalMachine, Form1.NALDebugKey, "Level"))
+        ClickOn(f.CheckBox24)
+        Assert.Equal(0, Value(Registry.LocalMachine, Form1.NALDebugKey, "Level"))
+        f.Dispose()
+        f = Start(Sub() Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey).SetValue("Level", 6))
+        Assert.True(f.CheckBox24.Checked)
+        Assert.Equal({True, True, False}, {f.CheckBox30.Checked, f.CheckBox31.Checked, f.CheckBox32.Checked})
+    End Sub
+
+    <Fact>
+    Public Sub ApplicationLauncherComponentsWriteOnOrOff()
+        Dim f As Form1 = Start()
+        Dim Boxes As New Dictionary(Of CheckBox, String) From {
+            {f.CheckBox13, "Workstation"}, {f.CheckBox14, "Reporting"}, {f.CheckBox15, "MUP"},
+            {f.CheckBox16, "Start"}, {f.CheckBox17, "Service"}, {f.CheckBox19, "Explorer"},
+            {f.CheckBox20, "Browser"}, {f.CheckBox25, "Library"}, {f.CheckBox26, "IPC"}, {f.CheckBox27, "MSI"}}
+        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
+            ClickOn(Box.Key)
+            Assert.Equal(1, Value(Registry.LocalMachine, Form1.NALDebugKey, Box.Value))
+            ClickOn(Box.Key)
+            Assert.Equal(0, Value(Registry.LocalMachine, Form1.NALDebugKey, Box.Value))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub MiscellaneousBoxesWriteTheirValues()
+        Dim f As Form1 = Start(Sub() Registry.CurrentUser.CreateSubKey(Form1.ZENworksKey).SetValue("ZWInstal.dll Log", 1))
+        f.TabControl1.SelectedTab = f.TabPage4
+        Assert.True(f.Check1.Checked)
+        ClickOn(f.CheckBox29)
+        Assert.Equal("2", Value(Registry.LocalMachine, Form1.ZENworksKey, "ZISWin Log"))
+        ClickOn(f.Check1)
+        Assert.Equal(0, Value(Registry.CurrentUser, Form1.ZENworksKey, "ZWInstal.dll Log"))
+        ClickOn(f.Check1)
+        Assert.Equal(1, Value(Registry.CurrentUser, Form1.ZENworksKey, "ZWInstal.dll Log"))
+        Dim Boxes As New Dictionary(Of CheckBox, String) From {
+            {f.CheckBox4, "NWGINA"}, {f.CheckBox33, "ReprtPol"}, {f.CheckBox34, "MigrtPol"}, {f.CheckBox35, "CopyPol"}}
+        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
+            ClickOn(Box.Key)
+            Assert.Equal(3, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
+        Next
+        For Each Greyed As CheckBox In {f.CheckBox28, f.CheckBox36, f.CheckBox37, f.CheckBox38}
+            ClickOn(Greyed)
+            Assert.True(Greyed.Checked)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub OptionsStoresTheSettingsAndTheToolsMenuShowsThem()
+        Dim f As Form1 = Start()
+        Dim op As New Options()
+        op.LogViewerText.Text = "Notepad.exe"
+        op.NalMasterCacheText.Text = "/tmp/nalcache"
+        op.CustomTool1NameText.Text = "Trace"
+        op.CustomTool1PathText.Text = "Ziswin.exe"
+        op.CustomTool2NameText.Text = ""
+        ClickOn(op.Button1)
+        Assert.Equal("Trace", Value(Registry.LocalMachine, Options.SettingsKey, "CustomTool1Name"))
+        Assert.Equal("/tmp/nalcache", Value(Registry.LocalMachine, Options.SettingsKey, "NalMasterCache"))
+        Assert.Equal("/tmp/nalcache", Form1.NalMasterCache)
+        GetType(MenuItem).GetMethod("OnPopup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.MenuItem7, New Object() {EventArgs.Empty})
+        Assert.Equal("Trace", f.MenuItem29.Text)
+        Assert.True(f.MenuItem29.Enabled)
+        Assert.Equal("(not assigned)", f.MenuItem30.Text)
+        Assert.False(f.MenuItem30.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub ExportWritesTheCheckedGroupsAsARegFile()
+        Start(Sub()
+                  Registry.LocalMachine.CreateSubKey(Form1.AgentDebugKey).SetValue("WM", 3)
+                  Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey).SetValue("Level", 15)
+                  Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey).SetValue("ZISWin Log", "2")
+                  Registry.CurrentUser.CreateSubKey(Form1.ZENworksKey).SetValue("ZWInstal.dll Log", 1)
+              End Sub)
+        Dim exp As New Export()
+        exp.CheckBox2.Checked = False
+        Dim RegFile As String = Path.GetTempFileName()
+        exp.WriteRegFile(RegFile)
+        Assert.Equal("Windows Registry Editor Version 5.00" & vbCrLf & vbCrLf &
+                     "[HKEY_LOCAL_MACHINE\Software\Novell\ZENworks\Debug]" & vbCrLf & """WM""=dword:00000003" & vbCrLf & vbCrLf &
+                     "[HKEY_LOCAL_MACHINE\Software\Novell\ZENworks]" & vbCrLf & """ZISWin Log""=""2""" & vbCrLf & vbCrLf &
+                     "[HKEY_CURRENT_USER\Software\Novell\ZENworks]" & vbCrLf & """ZWInstal.dll Log""=dword:00000001" & vbCrLf,
+                     File.ReadAllText(RegFile))
+        File.Delete(RegFile)
+    End Sub
+
+    <Fact>
+    Public Sub NalDiagRunsTheAgentsProgram()
+        Dim f As Form1 = Start()
+        f.MenuItem15.PerformClick()
+        Assert.True(Launched("Naldiag.exe "))
+    End Sub
+
+    <Fact>
+    Public Sub ZwsRegAndIpConfigRunCmd()
+        Dim f As Form1 = Start()
+        f.MenuItem18.PerformClick()
+        Assert.True(Launched("CMD /K " & Agent & "zwsreg.exe /?"))
+        Assert.True(Launched("zwsreg.exe /?"))
+        f.MenuItem23.PerformClick()
+        Assert.True(Launched("CMD /K @ipconfig /all"))
+    End Sub
+
+    <Fact>
+    Public Sub CustomToolRunsItsPath()
+        Dim f As Form1 = Start(Sub()
+                                   Registry.LocalMachine.CreateSubKey(Options.SettingsKey).SetValue("CustomTool4Name", "History")
+                                   Registry.LocalMachine.CreateSubKey(Options.SettingsKey).SetValue("CustomTool4Path", "Ziswin.exe /history")
+                               End Sub)
+        f.MenuItem32.PerformClick()
+        Assert.True(Launched("Ziswin.exe /history"))
     End Sub
 End Class
