@@ -43,6 +43,16 @@ Public Class Form1Tests
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
     End Sub
 
+    ' Clicks each box on, then off, and checks the value it writes under Key each time.
+    Private Shared Sub ClicksWrite(ByVal Boxes As Dictionary(Of CheckBox, String), ByVal Key As String, ByVal OnLevel As Integer)
+        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
+            ClickOn(Box.Key)
+            Assert.Equal(OnLevel, Value(Registry.LocalMachine, Key, Box.Value))
+            ClickOn(Box.Key)
+            Assert.Equal(0, Value(Registry.LocalMachine, Key, Box.Value))
+        Next
+    End Sub
+
     Private Shared Function Value(ByVal Hive As RegistryKey, ByVal Key As String, ByVal Name As String) As Object
         Using KeyPtr As RegistryKey = Hive.OpenSubKey(Key)
             Return KeyPtr.GetValue(Name)
@@ -76,12 +86,7 @@ Public Class Form1Tests
             {f.CheckBox10, "WMiPrint"}, {f.CheckBox11, "WMPrtNT"}, {f.CheckBox12, "WMPolHlp"},
             {f.CheckBox18, "ZenPolStatus"}, {f.CheckBox21, "WmZenCfg"}, {f.CheckBox22, "WMRUNDLL"},
             {f.CheckBox23, "ZenPol"}, {f.CheckBox39, "ZENWSREG"}}
-        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
-            ClickOn(Box.Key)
-            Assert.Equal(3, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
-            ClickOn(Box.Key)
-            Assert.Equal(0, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
-        Next
+        ClicksWrite(Boxes, Form1.AgentDebugKey, 3)
     End Sub
 
     <Fact>
@@ -126,12 +131,7 @@ Public Class Form1Tests
             {f.CheckBox13, "Workstation"}, {f.CheckBox14, "Reporting"}, {f.CheckBox15, "MUP"},
             {f.CheckBox16, "Start"}, {f.CheckBox17, "Service"}, {f.CheckBox19, "Explorer"},
             {f.CheckBox20, "Browser"}, {f.CheckBox25, "Library"}, {f.CheckBox26, "IPC"}, {f.CheckBox27, "MSI"}}
-        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
-            ClickOn(Box.Key)
-            Assert.Equal(1, Value(Registry.LocalMachine, Form1.NALDebugKey, Box.Value))
-            ClickOn(Box.Key)
-            Assert.Equal(0, Value(Registry.LocalMachine, Form1.NALDebugKey, Box.Value))
-        Next
+        ClicksWrite(Boxes, Form1.NALDebugKey, 1)
     End Sub
 
     <Fact>
