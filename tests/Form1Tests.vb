@@ -73,7 +73,16 @@ Public Class Form1Tests
         Dim f As Form1 = Start()
         Assert.Equal(Agent & "DebugLogs\", f.AgentDebugPath)
         Assert.Equal(Agent, f.NALDebugPath)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheRunningWindowsTitleAndTheVersion()
+        Dim f As Form1 = Start()
+        f.Text = "Main window"
         Assert.Same(f, Form1.DefInstance)
+        Using ab As New About()
+            Assert.Equal("Main window" & vbCrLf & "Version 1.0.0.0", ab.Label1.Text)
+        End Using
     End Sub
     <Fact>
     Public Sub WorkstationManagerBoxesWriteTheirValuesAndShowStoredOnes()
