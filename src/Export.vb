@@ -116,8 +116,8 @@ Friend Class Export
         ' The key constants hold doubled backslashes; a .reg file takes single ones.
         Lines.Append(vbCrLf & "[" & Hive.Name & "\" & DebugKey.Replace("\\", "\") & "]" & vbCrLf)
         For Each ValueName As String In DebugKeyPtr.GetValueNames()
-            Dim Value As Object = DebugKeyPtr.GetValue(ValueName)
             If OnlyValue <> "" And ValueName <> OnlyValue Then Continue For
+            Dim Value As Object = DebugKeyPtr.GetValue(ValueName)
             If TypeOf Value Is Integer Then
                 Lines.Append(Quote(ValueName) & "=dword:" & CInt(Value).ToString("x8") & vbCrLf)
             Else

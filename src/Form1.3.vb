@@ -247,7 +247,7 @@ Partial Friend Class Form1
 		
 		' Now let us check if this machine has a ZENDebug Control Center subkey,
 		' containing 'CustomToolxPath' and 'CustomToolxName' values ...
-		RegPtr = Registry.LocalMachine.CreateSubKey("Software\\Valvinor\\ZEN Debug Control Center")
+		RegPtr = Registry.LocalMachine.CreateSubKey(SettingsKey)
 		' Each optional setting overrides its default only when it is present and not empty.
 		ProductVersion = RegPtr.GetValue("LogViewer")
 		If ProductVersion <> "" Then LogViewer = ProductVersion

@@ -14,6 +14,7 @@ Partial Friend Class Form1
     Public Const AgentDebugKey As String = "Software\\Novell\\ZENworks\\Debug"
     Public Const NALDebugKey As String = "Software\\NetWare\\NAL\\1.0\\Debug"
     Public Const ZENworksKey As String = "Software\\Novell\\ZENworks"
+    Public Const SettingsKey As String = "Software\\Valvinor\\ZEN Debug Control Center"
     ''' <summary>
     ''' An empty tool name marks the slot as unassigned. The matching menu entry is then
     ''' disabled.

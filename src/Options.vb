@@ -3,8 +3,6 @@ Imports Microsoft.Win32
 Friend Class Options
     Inherits System.Windows.Forms.Form
 
-    Public Const SettingsKey As String = "Software\\Valvinor\\ZEN Debug Control Center"
-
     Friend WithEvents LogViewerText As System.Windows.Forms.TextBox
     Friend WithEvents ZENCleanupText As System.Windows.Forms.TextBox
     Friend WithEvents NalMasterCacheText As System.Windows.Forms.TextBox
@@ -89,7 +87,7 @@ Friend Class Options
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim RegPtr As RegistryKey
         ' The key is the one Form1_Load reads, so the settings also hold at the next start.
-        RegPtr = Registry.LocalMachine.CreateSubKey(SettingsKey)
+        RegPtr = Registry.LocalMachine.CreateSubKey(Form1.SettingsKey)
         Form1.LogViewer = Store(RegPtr, "LogViewer", LogViewerText)
         Form1.ZENCleanup = Store(RegPtr, "ZENCleanup", ZENCleanupText)
         Form1.NalMasterCache = Store(RegPtr, "NalMasterCache", NalMasterCacheText)

@@ -24,7 +24,7 @@ Public Class Form1Tests
     Private Function Start(Optional ByVal Seed As Action = Nothing) As Form1
         ' Mono keeps a deleted key's values in memory, so the values are deleted one by one.
         For Each Key As RegistryKey In {Registry.LocalMachine.CreateSubKey(Form1.AgentDebugKey), Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey),
-                                        Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey), Registry.LocalMachine.CreateSubKey(Options.SettingsKey),
+                                        Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey), Registry.LocalMachine.CreateSubKey(Form1.SettingsKey),
                                         Registry.CurrentUser.CreateSubKey(Form1.ZENworksKey)}
             For Each Name As String In Key.GetValueNames()
                 Key.DeleteValue(Name)
@@ -176,8 +176,8 @@ Public Class Form1Tests
         op.CustomTool1PathText.Text = "Ziswin.exe"
         op.CustomTool2NameText.Text = ""
         ClickOn(op.Button1)
-        Assert.Equal("Trace", Value(Registry.LocalMachine, Options.SettingsKey, "CustomTool1Name"))
-        Assert.Equal("/tmp/nalcache", Value(Registry.LocalMachine, Options.SettingsKey, "NalMasterCache"))
+        Assert.Equal("Trace", Value(Registry.LocalMachine, Form1.SettingsKey, "CustomTool1Name"))
+        Assert.Equal("/tmp/nalcache", Value(Registry.LocalMachine, Form1.SettingsKey, "NalMasterCache"))
         Assert.Equal("/tmp/nalcache", Form1.NalMasterCache)
         GetType(MenuItem).GetMethod("OnPopup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.MenuItem7, New Object() {EventArgs.Empty})
         Assert.Equal("Trace", f.MenuItem29.Text)
@@ -226,8 +226,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub CustomToolRunsItsPath()
         Dim f As Form1 = Start(Sub()
-                                   Registry.LocalMachine.CreateSubKey(Options.SettingsKey).SetValue("CustomTool4Name", "History")
-                                   Registry.LocalMachine.CreateSubKey(Options.SettingsKey).SetValue("CustomTool4Path", "Ziswin.exe /history")
+                                   Registry.LocalMachine.CreateSubKey(Form1.SettingsKey).SetValue("CustomTool4Name", "History")
+                                   Registry.LocalMachine.CreateSubKey(Form1.SettingsKey).SetValue("CustomTool4Path", "Ziswin.exe /history")
                                End Sub)
         f.MenuItem32.PerformClick()
         Assert.True(Launched("Ziswin.exe /history"))
