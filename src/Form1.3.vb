@@ -91,7 +91,7 @@ Partial Friend Class Form1
 		End If
 		' A value at or below MaxUncheckedLevel leaves the box unchecked. Late binding compares
 		' string-typed values such as "ZISWin Log" as numbers.
-		If DebugKeyPtr IsNot Nothing And DebugKeyPtr.GetValue(DebugValue) > MaxUncheckedLevel Then
+		If DebugKeyPtr IsNot Nothing AndAlso DebugKeyPtr.GetValue(DebugValue) > MaxUncheckedLevel Then
 			ChkBox.CheckState = 1
 		Else
 			ChkBox.CheckState = 0
@@ -236,14 +236,18 @@ Partial Friend Class Form1
 			' Close does not leave this routine, so the remaining path setup still runs.
 			Me.Close()
 		End If
+		RegPtr.Close()
 		' Get Tempfile path ...
 		RegPtr = Registry.LocalMachine.CreateSubKey("SYSTEM\\CurrentControlSet\\Control\\Session Manager\\Environment")
 		TempPath = RegPtr.GetValue("TEMP")
+		RegPtr.Close()
 		RegPtr = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Explorer\\User Shell Folders")
 		PersonalPath = RegPtr.GetValue("Personal")
+		RegPtr.Close()
 		
 		RegPtr = Registry.LocalMachine.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion")
 		ProgramsPath = RegPtr.GetValue("ProgramFilesDir")
+		RegPtr.Close()
 		
 		' Now let us check if this machine has a ZENDebug Control Center subkey,
 		' containing 'CustomToolxPath' and 'CustomToolxName' values ...

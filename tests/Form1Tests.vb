@@ -20,7 +20,8 @@ Public Class Form1Tests
         File.Delete(StubsLog)
     End Sub
 
-    ' Clears what the program keeps, seeds InstallPath and whatever Seed stores, and shows Form1.
+    ' Clears what the program keeps, seeds InstallPath and whatever Seed stores, and shows a new Form1
+    ' in place of the test's earlier one.
     Private Function Start(Optional ByVal Seed As Action = Nothing) As Form1
         ' Mono keeps a deleted key's values in memory, so the values are deleted one by one.
         For Each Key As RegistryKey In {Registry.LocalMachine.CreateSubKey(Form1.AgentDebugKey), Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey),
@@ -33,6 +34,7 @@ Public Class Form1Tests
         Next
         Registry.LocalMachine.CreateSubKey(Form1.ZENworksKey).SetValue("InstallPath", Agent)
         If Seed IsNot Nothing Then Seed()
+        If Form IsNot Nothing Then Form.Dispose()
         Form = New Form1()
         Form.Show()
         Return Form
@@ -96,6 +98,18 @@ Public Class Form1Tests
             {f.CheckBox18, "ZenPolStatus"}, {f.CheckBox21, "WmZenCfg"}, {f.CheckBox22, "WMRUNDLL"},
             {f.CheckBox23, "ZenPol"}, {f.CheckBox39, "ZENWSREG"}}
         ClicksWrite(Boxes, Form1.AgentDebugKey, 3)
+        ' A key that cannot be opened, here a file in the key's place, shows the boxes unchecked.
+        Dim KeyFolder As String = Environment.GetEnvironmentVariable("MONO_REGISTRY_PATH") & "/LocalMachine/software/novell/zenworks/debug"
+        f = Start(Sub()
+                      Directory.Delete(KeyFolder, True)
+                      File.WriteAllText(KeyFolder, "")
+                  End Sub)
+        Try
+            f.TabControl1.SelectedTab = f.TabPage2
+            Assert.False(f.CheckBox9.Checked)
+        Finally
+            File.Delete(KeyFolder)
+        End Try
     End Sub
 
     <Fact>
