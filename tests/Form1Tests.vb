@@ -170,10 +170,7 @@ Public Class Form1Tests
         Assert.Equal(1, Value(Registry.CurrentUser, Form1.ZENworksKey, "ZWInstal.dll Log"))
         Dim Boxes As New Dictionary(Of CheckBox, String) From {
             {f.CheckBox4, "NWGINA"}, {f.CheckBox33, "ReprtPol"}, {f.CheckBox34, "MigrtPol"}, {f.CheckBox35, "CopyPol"}}
-        For Each Box As KeyValuePair(Of CheckBox, String) In Boxes
-            ClickOn(Box.Key)
-            Assert.Equal(3, Value(Registry.LocalMachine, Form1.AgentDebugKey, Box.Value))
-        Next
+        ClicksWrite(Boxes, Form1.AgentDebugKey, 3)
         For Each Greyed As CheckBox In {f.CheckBox28, f.CheckBox36, f.CheckBox37, f.CheckBox38}
             ClickOn(Greyed)
             Assert.True(Greyed.Checked)
