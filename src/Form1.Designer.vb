@@ -1,11 +1,8 @@
-Imports Microsoft.VisualBasic.Compatibility
 Imports System.ComponentModel
 Imports System.IO
 Imports Microsoft.Win32
 Imports System.Environment
-Imports MSComctlLib
 Imports System.Security.Permissions
-Imports MSComCtl2
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,6 @@
 Imports VB = Microsoft.VisualBasic
 Imports System
 Imports System.Drawing.Printing
-Imports Microsoft.StdFormat
 
 Partial Friend Class Form1
     Inherits System.Windows.Forms.Form
