@@ -224,7 +224,7 @@ Partial Friend Class Form1
 	
 	Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		Dim RegPtr As RegistryKey
-		Dim ProductVersion As String
+		Dim SettingValue As String
 		
 		On Error Resume Next
 		RegPtr = Registry.LocalMachine.CreateSubKey(ZENworksKey)
@@ -252,28 +252,28 @@ Partial Friend Class Form1
 		' containing 'CustomToolxPath' and 'CustomToolxName' values ...
 		RegPtr = Registry.LocalMachine.CreateSubKey(SettingsKey)
 		' Each optional setting overrides its default only when it is present and not empty.
-		ProductVersion = RegPtr.GetValue("LogViewer")
-		If ProductVersion <> "" Then LogViewer = ProductVersion
-		ProductVersion = RegPtr.GetValue("ZENCleanup")
-		If ProductVersion <> "" Then ZENCleanup = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool1Path")
-		If ProductVersion <> "" Then CustomTool1Path = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool1Name")
-		If ProductVersion <> "" Then CustomTool1Name = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool2Path")
-		If ProductVersion <> "" Then CustomTool2Path = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool2Name")
-		If ProductVersion <> "" Then CustomTool2Name = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool3Path")
-		If ProductVersion <> "" Then CustomTool3Path = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool3Name")
-		If ProductVersion <> "" Then CustomTool3Name = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool4Path")
-		If ProductVersion <> "" Then CustomTool4Path = ProductVersion
-		ProductVersion = RegPtr.GetValue("CustomTool4Name")
-		If ProductVersion <> "" Then CustomTool4Name = ProductVersion
-		ProductVersion = RegPtr.GetValue("NalMasterCache")
-		If ProductVersion <> "" Then NalMasterCache = ProductVersion
+		SettingValue = RegPtr.GetValue("LogViewer")
+		If SettingValue <> "" Then LogViewer = SettingValue
+		SettingValue = RegPtr.GetValue("ZENCleanup")
+		If SettingValue <> "" Then ZENCleanup = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool1Path")
+		If SettingValue <> "" Then CustomTool1Path = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool1Name")
+		If SettingValue <> "" Then CustomTool1Name = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool2Path")
+		If SettingValue <> "" Then CustomTool2Path = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool2Name")
+		If SettingValue <> "" Then CustomTool2Name = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool3Path")
+		If SettingValue <> "" Then CustomTool3Path = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool3Name")
+		If SettingValue <> "" Then CustomTool3Name = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool4Path")
+		If SettingValue <> "" Then CustomTool4Path = SettingValue
+		SettingValue = RegPtr.GetValue("CustomTool4Name")
+		If SettingValue <> "" Then CustomTool4Name = SettingValue
+		SettingValue = RegPtr.GetValue("NalMasterCache")
+		If SettingValue <> "" Then NalMasterCache = SettingValue
 		
 		DefaultNALDebugPath = ZenInstallPath
 		NALDebugPath = DefaultNALDebugPath
