@@ -91,9 +91,9 @@ Partial Friend Class Form1
 		' A value at or below MaxUncheckedLevel leaves the box unchecked. Late binding compares
 		' string-typed values such as "ZISWin Log" as numbers.
 		If DebugKeyPtr IsNot Nothing AndAlso DebugKeyPtr.GetValue(DebugValue) > MaxUncheckedLevel Then
-			ChkBox.CheckState = 1
+			ChkBox.CheckState = CheckState.Checked
 		Else
-			ChkBox.CheckState = 0
+			ChkBox.CheckState = CheckState.Unchecked
 		End If
 		DebugKeyPtr.Close()
 		If ChkBox.Tag <> "" Then
@@ -172,9 +172,9 @@ Partial Friend Class Form1
 		If NewDebugLevel = 0 Then NewDebugLevel = 7
 		' These three tests read bits 4, 2 and 1 back into the boxes, so 15 checks all three, as 7
 		' does.
-		If NewDebugLevel >= 4 Then CheckBox30.CheckState = 1 Else CheckBox30.CheckState = 0
-		If NewDebugLevel = 2 Or NewDebugLevel = 3 Or NewDebugLevel >= 6 Then CheckBox31.CheckState = 1 Else CheckBox31.CheckState = 0
-		If NewDebugLevel Mod 2 = 1 Then CheckBox32.CheckState = 1 Else CheckBox32.CheckState = 0
+		If NewDebugLevel >= 4 Then CheckBox30.CheckState = CheckState.Checked Else CheckBox30.CheckState = CheckState.Unchecked
+		If NewDebugLevel = 2 Or NewDebugLevel = 3 Or NewDebugLevel >= 6 Then CheckBox31.CheckState = CheckState.Checked Else CheckBox31.CheckState = CheckState.Unchecked
+		If NewDebugLevel Mod 2 = 1 Then CheckBox32.CheckState = CheckState.Checked Else CheckBox32.CheckState = CheckState.Unchecked
 	End Sub
 	
 	Public Sub ViewLogFile(ByVal CheckBox As Object)
