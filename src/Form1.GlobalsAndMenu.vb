@@ -281,33 +281,33 @@ Partial Friend Class Form1
     ''' next time the menu opens, without a restart.
     ''' </summary>
     Private Sub MenuItem7_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem7.Popup
-        Dim i As String
-        i = "(not assigned)"
+        Dim NotAssigned As String
+        NotAssigned = "(not assigned)"
         ' VB treats a Nothing string as equal to "", so a tool slot whose name was never
         ' loaded counts as unassigned and gets the disabled placeholder.
         If CustomTool1Name = "" Then
-            MenuItem29.Text = i
+            MenuItem29.Text = NotAssigned
             MenuItem29.Enabled = False
         Else
             MenuItem29.Text = CustomTool1Name
             MenuItem29.Enabled = True
         End If
         If CustomTool2Name = "" Then
-            MenuItem30.Text = i
+            MenuItem30.Text = NotAssigned
             MenuItem30.Enabled = False
         Else
             MenuItem30.Text = CustomTool2Name
             MenuItem30.Enabled = True
         End If
         If CustomTool3Name = "" Then
-            MenuItem31.Text = i
+            MenuItem31.Text = NotAssigned
             MenuItem31.Enabled = False
         Else
             MenuItem31.Text = CustomTool3Name
             MenuItem31.Enabled = True
         End If
         If CustomTool4Name = "" Then
-            MenuItem32.Text = i
+            MenuItem32.Text = NotAssigned
             MenuItem32.Enabled = False
         Else
             MenuItem32.Text = CustomTool4Name
