@@ -201,9 +201,7 @@ Partial Friend Class Form1
         OpenFileDialog1.Filter = "Registry Files (*.reg)|*.reg|All Files (*.*)|*.*"
         ' The file name is cleared so the previous selection is not offered again.
         OpenFileDialog1.FileName = ""
-        Dim Dialog As DialogResult
-        Dialog = OpenFileDialog1.ShowDialog
-        If Dialog = Windows.Forms.DialogResult.OK Then
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' FileNames holds one entry per selected file. It is a single entry unless
             ' Multiselect is enabled on the dialog.
             For Each filename As String In OpenFileDialog1.FileNames

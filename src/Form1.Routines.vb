@@ -178,7 +178,6 @@ Partial Friend Class Form1
 	End Sub
 	
 	Public Sub ViewLogFile(ByVal CheckBox As Object)
-		Dim ApiResult As System.Windows.Forms.DialogResult
 		Dim LogPath As String
 		Dim Filename As String
 		Dim Filenames() As String
@@ -202,8 +201,7 @@ Partial Friend Class Form1
 		' The first filter matches the prefix with .log, .txt, .hst and .csv. The others widen to
 		' all log types and to all files.
 		OpenFileDialog1.Filter = (Filename & " Log Files (" & Filename & "*.log)|" & Filename & "*.log;" & Filename & "*.txt;" & Filename & "*.hst;" & Filename & "*.csv|All Log Files (*.log;*.txt;*.csv;*.hst)|*.log;*.txt;*.csv;*.hst|All Files (*.*)| *.*")
-		ApiResult = OpenFileDialog1.ShowDialog()
-		If ApiResult = System.Windows.Forms.DialogResult.OK Then
+		If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
 			Filenames = OpenFileDialog1.FileNames()
 			For Each Filename In Filenames
 				Try
