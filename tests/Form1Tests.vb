@@ -141,7 +141,6 @@ Public Class Form1Tests
         Assert.Equal(5, Value(Registry.LocalMachine, Form1.NALDebugKey, "Level"))
         ClickOn(f.CheckBox24)
         Assert.Equal(0, Value(Registry.LocalMachine, Form1.NALDebugKey, "Level"))
-        f.Dispose()
         f = Start(Sub() Registry.LocalMachine.CreateSubKey(Form1.NALDebugKey).SetValue("Level", 6))
         Assert.True(f.CheckBox24.Checked)
         Assert.Equal({True, True, False}, {f.CheckBox30.Checked, f.CheckBox31.Checked, f.CheckBox32.Checked})
